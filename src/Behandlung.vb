@@ -272,7 +272,7 @@ Public Class Behandlung
                 ' with another entry.
                 If Behandungdetail1.HasChanges Then Behandungdetail1.Check_Changes()
 
-                OnLoad = True
+                Globals.OnLoad = True
 
                 ' A group node (negative Tag) hides the tabs. A missing selection throws, and the
                 ' Catch below hides them too.
@@ -296,7 +296,7 @@ Public Class Behandlung
             End Try
         Finally
             ' OnLoad is reset even when loading fails.
-            OnLoad = False
+            Globals.OnLoad = False
         End Try
     End Sub
     Public Sub enable_disable_tabs(enable As Boolean)

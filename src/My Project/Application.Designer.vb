@@ -1,0 +1,13 @@
+Namespace My
+    Partial Friend Class MyApplication
+        Inherits Global.Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase
+
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.IsSingleInstance = False
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+    End Class
+End Namespace
