@@ -21,7 +21,7 @@ Public Module TestDb
         Return Path.Combine(d.FullName, relative)
     End Function
 
-    ''' <summary>Empties the test database and loads db/schema.sql and tests/testdata.sql.</summary>
+    ''' <summary>Empties the test database and loads db/schema.sql tests/testdata.sql and tests/data/*.sql.</summary>
     Public Sub Reset()
         Dim cs = "Host=127.0.0.1;Port=5432;Username=dpm;Password=dpm;Database=" & DbName
         DPM2016.My.MySettings.Default("DPMConnectionString") = cs
@@ -30,9 +30,9 @@ Public Module TestDb
         NpgsqlConnection.ClearAllPools()
         Using con As New NpgsqlConnection(cs)
             con.Open()
-            For Each sql In {"drop schema public cascade; create schema public;",
-                             File.ReadAllText(RepoFile("db/schema.sql")),
-                             File.ReadAllText(RepoFile("tests/testdata.sql"))}
+            Dim files = {RepoFile("db/schema.sql"), RepoFile("tests/testdata.sql")}.ToList
+            If Directory.Exists(RepoFile("tests/data")) Then files.AddRange(Directory.GetFiles(RepoFile("tests/data"), "*.sql").OrderBy(Function(f) f))
+            For Each sql In {"drop schema public cascade; create schema public;"}.Concat(files.Select(AddressOf File.ReadAllText))
                 Using cmd As New NpgsqlCommand(sql, con)
                     cmd.ExecuteNonQuery()
                 End Using
