@@ -96,7 +96,7 @@ Public Class MyCombobox
     End Get
     Set(ByVal value As String)
       m_displaymember = value
-      Me.DisplayMember = m_displaymember
+      MyBase.DisplayMember = m_displaymember
     End Set
   End Property
   Public Property Valuemember() As String
@@ -105,7 +105,7 @@ Public Class MyCombobox
     End Get
     Set(ByVal value As String)
       m_valuememeber = value
-      Me.ValueMember = m_valuememeber
+      MyBase.ValueMember = m_valuememeber
     End Set
   End Property
   Public Overloads Property SelectedValue() As Object
