@@ -32,8 +32,8 @@ Public Module TestDb
             con.Open()
             Dim files = {RepoFile("db/schema.sql"), RepoFile("tests/testdata.sql")}.ToList
             If Directory.Exists(RepoFile("tests/data")) Then files.AddRange(Directory.GetFiles(RepoFile("tests/data"), "*.sql").OrderBy(Function(f) f))
-            For Each sql In {"drop schema public cascade; create schema public;"}.Concat(files.Select(AddressOf File.ReadAllText))
-                Using cmd As New NpgsqlCommand(sql, con)
+            For Each script As String In {"drop schema public cascade; create schema public;"}.Concat(files.Select(AddressOf File.ReadAllText))
+                Using cmd As New NpgsqlCommand(script, con)
                     cmd.ExecuteNonQuery()
                 End Using
             Next

@@ -1,0 +1,34 @@
+''' <summary>
+''' The start: frmMain loads the column titles and opens the patient window on the first patient.
+''' </summary>
+Public Class StartTests
+    Public Sub New()
+        TestDb.Reset()
+    End Sub
+
+    <Fact>
+    Public Sub Start_opens_the_patient_window_on_the_first_patient()
+        Dim f As New frmMain
+        f.Show()
+        Application.DoEvents()
+        Try
+            Assert.True(Globals.Spaltendaten.Rows.Count > 0)
+            Dim p = f.MdiChildren.OfType(Of Patient).Single
+            Assert.Equal(1, p.PatientNr)
+            Assert.StartsWith("1 ", p.Text)
+            Assert.Contains(TestDb.Scalar("select name from privat where nrprivat=1").ToString, p.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Beenden_closes_the_program()
+        Dim f As New frmMain
+        f.Show()
+        Application.DoEvents()
+        f.BeendenToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class
