@@ -53,6 +53,11 @@ Public Module TestDb
         End Using
     End Function
 
+    ''' <summary>Calls a private method of a form or control, as its event would.</summary>
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(target, args)
+    End Function
+
     ''' <summary>
     ''' Runs an action that opens message boxes and answers each with the given result.
     ''' </summary>
