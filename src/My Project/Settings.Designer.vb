@@ -11,7 +11,6 @@ Namespace My
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),
          Global.System.Configuration.DefaultSettingValueAttribute("Host=127.0.0.1;Port=5432;Database=dpm;Username=dpm;Password=dpm")>
         Public ReadOnly Property DPMConnectionString() As String
             Get
