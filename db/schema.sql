@@ -92,6 +92,7 @@ create table firmaap (
     nrfirma integer not null,
     name varchar(60),
     vorname varchar(60),
+    funktion varchar(60),
     tel varchar(30),
     e_mail varchar(80),
     aktiv boolean not null default true,

@@ -200,6 +200,7 @@ Public Class frmFirma
     End Sub
     Private Sub frmFirma_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DB As New clsDB
+        Call Fill_Stammdaten()
 
         ' Without a preset number, the first row of Firma is used, with its first column taken as
         ' the number. An empty table throws here.
@@ -259,6 +260,7 @@ Public Class frmFirma
                             ' picker with a CustomFormat of one space. Save_Data reads exactly
                             ' that single space as "store null", so the two must stay identical.
                             dtpicker.Value = dr(column.ColumnName)
+                            dtpicker.CustomFormat = ""
                             dtpicker.Format = DateTimePickerFormat.Short
                         Catch
                             dtpicker.CustomFormat = " "
@@ -338,8 +340,8 @@ Public Class frmFirma
         Dim dtp_time As DateTimePicker
         dtp_time = DirectCast(sender, DateTimePicker)
         dtp_time.CustomFormat = ""
-        ' Picking a date makes a blanked picker visible again. Loading a value in Get_Data also
-        ' passes through here.
+        ' Picking a date makes a blanked picker visible again. Loading a changed value in Get_Data
+        ' also passes through here.
         dtp_time.Format = DateTimePickerFormat.Short
 
     End Sub
