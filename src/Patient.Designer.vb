@@ -143,6 +143,8 @@ Partial Class Patient
         '
         Me.tstxtsuche.Name = "tstxtsuche"
         Me.tstxtsuche.Size = New System.Drawing.Size(100, 25)
+        ' Mono sizes a tool strip text box by its text; the minimum keeps the empty search field usable.
+        Me.tstxtsuche.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'tsbtnfirst
         '
