@@ -53,8 +53,7 @@ Public Class PatientTests
             Assert.Equal(shown, p.PatientNr)
             Assert.Equal(saved, Db("select name from privat where nrprivat=1"))
         Finally
-            p.PatientDetails1.HasChanges = False
-            p.Close()
+            Discard(p)
         End Try
     End Sub
 
@@ -202,6 +201,7 @@ Public Class PatientTests
         If Not closed Then Discard(p)
     End Sub
 
+    ''' <summary>Drops unsaved edits so that closing asks nothing.</summary>
     Private Sub Discard(ByVal p As Patient)
         p.PatientDetails1.HasChanges = False
         p.PatientAbrechnung1.HasChanges = False
