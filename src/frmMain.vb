@@ -12,7 +12,6 @@ Public Class frmMain
 
     Private Sub SpaltentitelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpaltentitelToolStripMenuItem.Click
         Dim s As New frmSysadminTableSelector
-        s.ShowDialog()
         Dim tablen As String
         tablen = s.tablename
         If tablen = "" Then Exit Sub

@@ -1,7 +1,13 @@
 ''' <summary>
-''' Lets the user choose one of the database's tables. tablename is "" unless OK was pressed.
+''' Lets the user choose one of the database's tables. The caller only creates it and reads
+''' tablename, so it shows itself as a dialog when created; tablename is "" unless OK was pressed.
 ''' </summary>
 Public Class frmSysadminTableSelector
+
+    Public Sub New()
+        InitializeComponent()
+        ShowDialog()
+    End Sub
 
     Public ReadOnly Property tablename As String
         Get
