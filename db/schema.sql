@@ -370,7 +370,7 @@ insert into sprache values ('D', 'Deutsch'), ('F', 'Französisch'), ('I', 'Itali
 insert into status values (1, 'Aktiv'), (2, 'Passiv');
 insert into geschlecht values (1, 'männlich'), (2, 'weiblich');
 insert into konto values (1, 'Post'), (2, 'Bank'), (3, 'Kasse');
-insert into estyp values (1, 'ESR orange', '01', '123456', '010001628');
+insert into estyp values (1, 'ESR orange', '01', '123456', '01000162');
 insert into taxpunkt values (1, 'Privat'), (2, 'SUVA'), (3, 'Minimal'), (4, 'Maximal'), (5, 'Dentotar');
 insert into ansatz values (1, 'Privat', 3.10), (2, 'UV/MV/IV', 3.35), (3, 'Dentotar', 1.00);
 insert into abrtyp values (1, 'Privat', 1, 1, false, false), (2, 'UV/MV/IV', 2, 2, true, true),

@@ -155,7 +155,7 @@ Public Class clsDB
         ElseIf parameter <> "" Then
             sql = parameter
         End If
-        Get_Tabledata("Daten", "", sql)
+        Get_Tabledata("Auswertung", "", sql)
         Return IO.Path.Combine(IO.Path.GetTempPath, "DPM_Report_" & nr & ".frx")
     End Function
 
