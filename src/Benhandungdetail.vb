@@ -916,6 +916,7 @@ Public Class Benhandungdetail
 
         Save_Data()
         db.Recalc_Leistungen(Behandlungsnr, CDbl(mtxtTaxpunktwert.Text))
+        evhandler.Fire_Taxpunktwert_changed(Behandlungsnr, Patientnr, CDbl(mtxtTaxpunktwert.Text))
         Save_Data()
         Recalc_Totale()
 

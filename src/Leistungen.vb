@@ -701,7 +701,7 @@ Public Class Leistungen
                         Case Taxpunkttyp.Suva
                             dr("taxpunkte") = DRV("suvatarif")
                         Case Taxpunkttyp.Dentotar
-                            Me.DIPunkte.Value = DRV("Taxpunkte_UV_MV_IV")
+                            dr("taxpunkte") = DRV("Taxpunkte_UV_MV_IV")
                     End Select
                 End If
             End If
@@ -727,13 +727,15 @@ Public Class Leistungen
                     tot = dr("taxpunkte") * anzahl * dr("Frankenprotaxpunkt")
                     dr("total") = tot.ToString("N2")
                 Else
-                    tot = anzahl * dr("frankenprotaxpunkt").value
+                    dr("taxpunkte") = 0
+                    dr("frankenprotaxpunkt") = DRV("frankenbetrag")
+                    tot = anzahl * dr("frankenprotaxpunkt")
                     dr("total") = tot.ToString("N2")
                 End If
 
             End If
 
-            If Me.DIPunkte.Enabled = False Then
+            If (ssonummer = "" And Me.DIPunkte.Enabled = False) Or (ssonummer <> "" And DRV("frankenbetrag") >= 0.1) Then
                 dr("absolut") = 1
             Else
                 dr("absolut") = 0
