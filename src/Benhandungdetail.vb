@@ -309,7 +309,7 @@ Public Class Benhandungdetail
     End Sub
     Public Sub get_data_for_control(ByRef ctl As Control, ByRef R As DataRow)
         Dim C As DataColumn
-        For Each C In db.dsDaten.Tables(0).Columns
+        For Each C In R.Table.Columns
             Try
                 If UCase(ctl.Name) = "TXT" & UCase(C.ColumnName) Then
                     ctl.Text = R(C.ColumnName)
@@ -698,7 +698,7 @@ Public Class Benhandungdetail
             ' Choosing an invoice type sets its billing type. That raises the billing-type
             ' handler, which sets the Ansatz and the tax point. The Ansatz handler then sets the
             ' point value and recalculates. The whole chain is skipped during Get_Data.
-            For Each DR In Inttables.Inttables.Tables("rgtyp").Rows
+            For Each DR In Inttables.Inttables.Tables("RGTYP_BH").Rows
                 If DR("nrrgtyp") = cbboxNRRGtyp.SelectedValue Then
                     cbboxNrAbrechnungstyp.SelectedValue = DR("nrabrechnungstyp")
                 End If
