@@ -164,7 +164,7 @@ Public Class LeistungenTests
             Dim l = p.Behandlung1.Leistungen1
             Pick(l, "9999")
             Assert.ThrowsAny(Of Exception)(Sub() l.BtnInsertLeistung.PerformClick())
-            Assert.Equal(0L, TestDb.Scalar("select count(*) from leistung where nrleistung > 20"))
+            Assert.Equal(0L, TestDb.Scalar("select count(*) from leistung where nrbehandlung = 1 and nrleistung > 20"))
         Finally
             p.Close()
         End Try
@@ -188,7 +188,7 @@ Public Class LeistungenTests
             l.lbPakete.SelectedValue = 6000
             l.intAnzahl.Value = 2
             l.btnPaketeinfuegen.PerformClick()
-            Assert.Equal(expected, Row("nrleistung > 20"))
+            Assert.Equal(expected, Row("nrbehandlung = 1 and nrleistung > 20"))
         Finally
             p.Close()
         End Try

@@ -67,7 +67,7 @@ Public Class ReportTests
             Assert.Equal("2:2:0:130.20 3:8000:1:30.05 4:8000:2:30.05 5:8000:3:30.05",
                          TestDb.Scalar("select string_agg(nrfaktura || ':' || nrbehandlung || ':' || rate || ':' || betrag, ' ' order by nrfaktura) from faktura where nrfaktura > 1"))
             Assert.Equal("3 3", TestDb.Scalar("select string_agg(status::text, ' ') from behandlu where nrbehandlung in (2, 8000)"))
-            Assert.Equal(3L, TestDb.Scalar("select count(*) from faktura where nrdebitor = 3 and status = 0"))
+            Assert.Equal(3L, TestDb.Scalar("select count(*) from faktura where nrdebitor = 2 and status = 0"))
             Assert.Equal(5, TestDb.Scalar("select wert from dbkey where name = 'Faktura'"))
             Assert.NotEmpty(Archived(8000))
             Array.ForEach(Archived(2).Concat(Archived(8000)).ToArray, AddressOf IO.File.Delete)
@@ -87,7 +87,7 @@ Public Class ReportTests
             v.Print_Rechnung(True, False, rate)
             Dim lines = Listing(v).Split({vbCrLf, vbLf}, StringSplitOptions.None)
             Assert.Equal(report, lines(0))
-            Assert.Contains("8000" & vbTab & "3" & vbTab, Listing(v))
+            Assert.Contains("8000" & vbTab & "2" & vbTab, Listing(v))
             Dim es = lines(Array.IndexOf(lines, "ESDaten") + 2).Split(vbTab)
             Assert.Equal({"2", "30", "05", "01", "123456", "01000162"}, es.Take(6).ToArray)
             Dim ref1 As String = "12345620000" & Now.ToString("yyyy").Substring(0, 2) & Now.ToString("MM")

@@ -27,6 +27,8 @@ Public Module TestDb
         DPM2016.My.MySettings.Default("DPMConnectionString") = cs
         DPM2016.My.MySettings.Default("DocArchivPath") = Path.GetTempPath()
         IntTables.Inttables.Tables.Clear()
+        ' Controls of the windows that earlier tests closed stay attached to the old handler.
+        Globals.EVH = New Generic_Event_Handler
         NpgsqlConnection.ClearAllPools()
         Using con As New NpgsqlConnection(cs)
             con.Open()

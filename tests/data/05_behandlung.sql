@@ -16,4 +16,4 @@ insert into leistung (nrleistung, nrbehandlung, datum, sso_nummer, bezd, taxpunk
 insert into zahlung (nrzahlung, nrdebitor, nrbehandlung, betrag, vorauszahlung, status, aktiv)
     values (5000, 5000, 5000, 200, true, 1, true);
 update dbkey set wert = greatest(wert, case name when 'Privat' then 5000 when 'Behandlung' then 5001
-    when 'Leistung' then 5001 when 'Zahlung' then 5000 else wert end);
+    when 'Zahlung' then 5000 else wert end);
