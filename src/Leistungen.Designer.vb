@@ -192,6 +192,7 @@ Partial Class Leistungen
         '
         Me.txtfilter.Name = "txtfilter"
         Me.txtfilter.Size = New System.Drawing.Size(100, 25)
+        Me.txtfilter.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'Panel4
         '

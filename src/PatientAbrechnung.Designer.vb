@@ -23,7 +23,7 @@ Partial Class PatientAbrechnung
         Me.lblRgtyp = New System.Windows.Forms.Label()
         Me.cbboxnrrgtyp = New DPM2016.MyCombobox()
         Me.lblRabatt = New System.Windows.Forms.Label()
-        Me.txtrabatt = New System.Windows.Forms.TextBox()
+        Me.txtrabatt = New Syncfusion.Windows.Forms.Tools.DoubleTextBox()
         Me.lblEstyp = New System.Windows.Forms.Label()
         Me.cbboxestyp = New DPM2016.MyCombobox()
         Me.SuspendLayout()
@@ -91,7 +91,7 @@ Partial Class PatientAbrechnung
     Friend WithEvents lblRgtyp As System.Windows.Forms.Label
     Friend WithEvents cbboxnrrgtyp As DPM2016.MyCombobox
     Friend WithEvents lblRabatt As System.Windows.Forms.Label
-    Friend WithEvents txtrabatt As System.Windows.Forms.TextBox
+    Friend WithEvents txtrabatt As Syncfusion.Windows.Forms.Tools.DoubleTextBox
     Friend WithEvents lblEstyp As System.Windows.Forms.Label
     Friend WithEvents cbboxestyp As DPM2016.MyCombobox
 End Class

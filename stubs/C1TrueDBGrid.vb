@@ -147,6 +147,13 @@ Namespace C1.Win.C1TrueDBGrid
             If Captions.ContainsKey(e.Column.DataPropertyName) Then e.Column.HeaderText = Captions(e.Column.DataPropertyName)
         End Sub
 
+        ' A right-click on a selected row keeps the selection for the context menu.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim row As Integer = HitTest(e.X, e.Y).RowIndex
+            If e.Button = MouseButtons.Right AndAlso row >= 0 AndAlso Rows(row).Selected Then Return
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Friend ReadOnly Property GridColumns As DataGridViewColumnCollection
             Get
                 Return MyBase.Columns

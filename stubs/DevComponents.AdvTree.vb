@@ -162,6 +162,12 @@ Namespace DevComponents.AdvTree
             ' Click is raised by OnNodeMouseClick, once the clicked node is selected.
         End Sub
 
+        ' A right-click selects the node under the pointer before the context menu opens.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If e.Button = MouseButtons.Right AndAlso GetNodeAt(e.Location) IsNot Nothing Then MyBase.SelectedNode = GetNodeAt(e.Location)
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Protected Overrides Sub OnNodeMouseClick(e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
             MyBase.OnNodeMouseClick(e)
             MyBase.SelectedNode = e.Node

@@ -34,6 +34,15 @@ Public Class BehandlungTests
         TestDb.CallPrivate(b, "treebehandlungen_Click", b.treebehandlungen, EventArgs.Empty)
     End Sub
 
+    ''' <summary>A right-click on the node of treatment nr.</summary>
+    Private Sub RightClick(ByVal nr As Integer)
+        Dim tv As TreeView = b.treebehandlungen, before = b.treebehandlungen.SelectedNode
+        b.treebehandlungen.SelectedNode = FindNode(b.treebehandlungen.Nodes, nr, nr)
+        Dim r = tv.SelectedNode.Bounds
+        b.treebehandlungen.SelectedNode = before
+        TestDb.CallPrivate(tv, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, r.X + 2, r.Y + 2, 0))
+    End Sub
+
     Private Function Db(ByVal sql As String) As String
         Return Convert.ToString(TestDb.Scalar(sql))
     End Function
@@ -101,7 +110,8 @@ Public Class BehandlungTests
     <InlineData(5, False, "Kostenvoranschlag abschliessen", False)>
     Public Sub Context_menu_follows_the_group(ByVal nr As Integer, ByVal canClose As Boolean, ByVal text As String, ByVal resetShown As Boolean)
         Open(1)
-        Click(nr)
+        RightClick(nr)
+        Assert.Equal(nr, CInt(b.treebehandlungen.SelectedNode.Tag))
         TestDb.CallPrivate(b, "ctxmenubehandlung_Opening", b.ctxmenubehandlung, New ComponentModel.CancelEventArgs)
         If nr <> 5 Then Assert.Equal(canClose, b.BehandlungabschliessenToolStripMenuItem1.Enabled)
         Assert.Equal(text, b.BehandlungabschliessenToolStripMenuItem1.Text)
@@ -176,6 +186,15 @@ Public Class BehandlungTests
         Assert.Equal({"1,000.00", "200.00", "20.00", rabatt, total}, {d.txtcBehandlungstotal.Text, d.txtcVorauszahlungen.Text, d.txtcRatenzuschlat.Text, d.txtcRabatt.Text, d.txtcTotal.Text})
         Assert.Equal(total, CDbl(Db("select total from behandlu where nrbehandlung=5000")).ToString("0.00"))
         Assert.EndsWith(" / " & total, b.treebehandlungen.SelectedNode.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Cleared_discount_saves_the_last_number()
+        Open(1)
+        d.mtxtRabatt.Text = "3.00"
+        d.mtxtRabatt.Text = ""
+        d.tsbtnSave.PerformClick()
+        Assert.Equal("3.00", Db("select rabatt from behandlu where nrbehandlung=1"))
     End Sub
 
     <Fact>

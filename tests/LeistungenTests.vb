@@ -85,6 +85,7 @@ Public Class LeistungenTests
         Dim p = Open()
         Try
             Dim l = p.Behandlung1.Leistungen1
+            Assert.True(l.txtfilter.TextBox.Width >= 100)
             l.txtfilter.Text = "füllung"
             TestDb.CallPrivate(l, "txtfilter_KeyUp", l.txtfilter, New KeyEventArgs(Keys.G))
             Assert.Equal({"4010 Füllung einflächig", "4020 Füllung zweiflächig"}, Items(l.lbtarif1))
@@ -163,7 +164,9 @@ Public Class LeistungenTests
         Try
             Dim l = p.Behandlung1.Leistungen1
             Pick(l, "9999")
-            Assert.ThrowsAny(Of Exception)(Sub() l.BtnInsertLeistung.PerformClick())
+            Dim e As New ApplicationServices.UnhandledExceptionEventArgs(True, Assert.ThrowsAny(Of Exception)(Sub() l.BtnInsertLeistung.PerformClick()))
+            TestDb.Answering(DialogResult.OK, Sub() TestDb.CallPrivate(New DPM2016.My.MyApplication, "MyApplication_UnhandledException", Nothing, e))
+            Assert.False(e.ExitApplication)
             Assert.Equal(0L, TestDb.Scalar("select count(*) from leistung where nrbehandlung = 1 and nrleistung > 20"))
         Finally
             p.Close()
@@ -204,6 +207,8 @@ Public Class LeistungenTests
             Assert.Equal("1010 4010", Convert.ToString(TestDb.Scalar("select string_agg(sso_nummer, ' ' order by nrleistung) from leistung where aktiv and nrbehandlung = 1")))
             l.C1Leistungen.Rows(0).Selected = True
             l.C1Leistungen.Rows(1).Selected = True
+            Dim cell = l.C1Leistungen.GetCellDisplayRectangle(0, 1, False)
+            TestDb.CallPrivate(l.C1Leistungen, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 2, cell.Y + 2, 0))
             TestDb.Answering(DialogResult.Yes, Sub() l.LöschenToolStripMenuItem.PerformClick())
             Assert.Equal(0L, TestDb.Scalar("select count(*) from leistung where aktiv and nrbehandlung = 1"))
             Assert.Equal(0, CType(l.C1Leistungen.DataSource, DataTable).Rows.Count)

@@ -160,6 +160,7 @@ Public Class PatientTests
             Assert.False(a.HasChanges)
             a.cbboxnrrgtyp.SelectedValue = 2
             a.txtrabatt.Text = "5"
+            a.txtrabatt.Text = "abc"
             Assert.True(a.HasChanges)
             p.tsbtnSave.PerformClick()
             Assert.False(a.HasChanges)

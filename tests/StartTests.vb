@@ -23,6 +23,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Image_buttons_and_tree_icons_can_be_seen()
+        Dim p As New Patient
+        p.Show()
+        Try
+            For Each img As Drawing.Bitmap In {p.tsbtnquit.Image, p.Behandlung1.treebehandlungen.ImageList.Images(0)}
+                Assert.Equal({255, 255}, {img.GetPixel(0, 0).A, img.GetPixel(8, 8).A})
+                Assert.NotEqual(img.GetPixel(0, 0), img.GetPixel(8, 8))
+            Next
+        Finally
+            p.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Beenden_closes_the_program()
         Dim f As New frmMain
         f.Show()
