@@ -322,6 +322,8 @@ create view view_abgeschlossene_behandlungen as
     where b.status = 2 and b.aktiv;
 
 -- Invoice data per typ: 1 payment-slip row, 2 treatment and patient, 3 services, 4 service list.
+-- Instalments are equal, rounded to 0.05; the odd rest goes on the first one when
+-- ungeraterateamstart is set, else on the last.
 create function sp_get_fakturadata(behandlungsnr integer, typ integer, betrag numeric default 0,
                                    rate integer default 0) returns refcursor language plpgsql as $$
 declare
@@ -336,8 +338,9 @@ begin
         from (select b.nrestyp, (select k.wert + 1 from dbkey k where k.name = 'Faktura') as fakturanr,
                      case when sp_get_fakturadata.betrag <> 0 then sp_get_fakturadata.betrag
                           when sp_get_fakturadata.rate < 1 or b.anzahlraten < 1 then b.total
-                          when sp_get_fakturadata.rate < b.anzahlraten then round(b.total / b.anzahlraten, 2)
-                          else b.total - round(b.total / b.anzahlraten, 2) * (b.anzahlraten - 1) end as betrag
+                          when sp_get_fakturadata.rate <> case when b.ungeraterateamstart then 1 else b.anzahlraten end
+                              then round(b.total / b.anzahlraten * 20) / 20
+                          else b.total - round(b.total / b.anzahlraten * 20) / 20 * (b.anzahlraten - 1) end as betrag
               from behandlu b where b.nrbehandlung = sp_get_fakturadata.behandlungsnr) a
         join estyp e on e.nrestyp = a.nrestyp;
     elsif typ = 2 then
@@ -363,7 +366,7 @@ end $$;
 -- Rows the program needs.
 insert into privat (nrprivat, name, vorname, patient, aktiv, mutierer)
     values (0, '', '', true, false, 0);
-insert into behandlu (nrbehandlung, aktiv) values (0, false);
+insert into behandlu (nrbehandlung, aktiv, taxpunktwert) values (0, false, 3.10);
 
 insert into anrede values (1, 'Herr'), (2, 'Frau');
 insert into titel values (0, ''), (1, 'Dr.'), (2, 'Prof.');

@@ -21,8 +21,8 @@ Public Class clsDB
             Get_Proceduredata(table, paramTable)
             Exit Sub
         End If
-        ' Without a where, rows come in key order (the first column), as SQL Server's clustered key gave them.
-        If sql = "" And where = "" Then where = "order by 1"
+        ' Without an order by, rows come in key order (the first column), as SQL Server's clustered key gave them.
+        If sql = "" And InStr(where, "order by", CompareMethod.Text) = 0 Then where = where & " order by 1"
         If sql = "" Then sql = "select * from " & table & " " & where
         da = New Npgsql.NpgsqlDataAdapter(Command(sql, parameter))
         da.Fill(dsDaten, table)

@@ -23,6 +23,7 @@ Partial Class frmStammdaten
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.cbboxTabelle = New System.Windows.Forms.ComboBox()
         Me.btnSpeichern = New System.Windows.Forms.Button()
+        Me.btnNeu = New System.Windows.Forms.Button()
         Me.C1Stammdaten = New C1.Win.C1TrueDBGrid.C1TrueDBGrid()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -31,6 +32,7 @@ Partial Class frmStammdaten
         '
         Me.Panel1.Controls.Add(Me.cbboxTabelle)
         Me.Panel1.Controls.Add(Me.btnSpeichern)
+        Me.Panel1.Controls.Add(Me.btnNeu)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -53,6 +55,14 @@ Partial Class frmStammdaten
         Me.btnSpeichern.Size = New System.Drawing.Size(75, 23)
         Me.btnSpeichern.TabIndex = 1
         Me.btnSpeichern.Text = "Speichern"
+        '
+        'btnNeu
+        '
+        Me.btnNeu.Location = New System.Drawing.Point(297, 7)
+        Me.btnNeu.Name = "btnNeu"
+        Me.btnNeu.Size = New System.Drawing.Size(75, 23)
+        Me.btnNeu.TabIndex = 2
+        Me.btnNeu.Text = "Neu"
         '
         'C1Stammdaten
         '
@@ -78,5 +88,6 @@ Partial Class frmStammdaten
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents cbboxTabelle As System.Windows.Forms.ComboBox
     Friend WithEvents btnSpeichern As System.Windows.Forms.Button
+    Friend WithEvents btnNeu As System.Windows.Forms.Button
     Friend WithEvents C1Stammdaten As C1.Win.C1TrueDBGrid.C1TrueDBGrid
 End Class

@@ -12,6 +12,13 @@ Public Class frmStammdaten
         spalten.Spaltentitel_aktualisieren(C1Stammdaten, db.dsDaten.Tables(0).TableName, db.dsDaten.Tables(0), True)
     End Sub
 
+    ' An empty active row for the user to fill in, key included; Speichern writes it.
+    Private Sub btnNeu_Click(sender As Object, e As EventArgs) Handles btnNeu.Click
+        Dim r As DataRow = db.dsDaten.Tables(0).NewRow
+        r("aktiv") = True
+        db.dsDaten.Tables(0).Rows.Add(r)
+    End Sub
+
     Private Sub btnSpeichern_Click(sender As Object, e As EventArgs) Handles btnSpeichern.Click
         db.Update_Data()
     End Sub

@@ -90,6 +90,7 @@ Public Class BehandlungTests
         Assert.Equal(nr, CInt(b.treebehandlungen.SelectedNode.Tag))
         Assert.Equal(-11, CInt(b.treebehandlungen.SelectedNode.Parent.Tag))
         Assert.Equal(nr, d.Behandlungsnr)
+        Assert.Equal(3.1, b.Leistungen1.Frankenwert)
         Assert.Equal("2", d.cbboxNRRGtyp.SelectedValue)
         Assert.Equal("1", Db("select count(*) from behandlu where nrbehandlung=0"))
     End Sub

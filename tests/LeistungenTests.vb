@@ -274,6 +274,7 @@ Public Class LeistungenTests
             Dim l = p.Behandlung1.Leistungen1
             Assert.Equal(4.0, l.Frankenwert)
             Assert.Equal(240D, CDec(CType(l.C1Leistungen.DataSource, DataTable).Select("nrleistung = 2")(0)("total")))
+            Assert.Equal("1 2 3", String.Join(" ", CType(l.C1Leistungen.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("nrleistung"))))
             Assert.Equal("Behandlungstotal: 213.00", l.tslabelbhtotal.Text)
         Finally
             p.Close()

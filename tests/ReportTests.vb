@@ -54,8 +54,13 @@ Public Class ReportTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub Invoicing_run_books_one_invoice_per_instalment()
+    ''' <summary>Equal instalments to 0.05; the odd rest on the first one when ungeraterateamstart is set, else on the last.</summary>
+    <Theory>
+    <InlineData("90.15", False, "30.05 30.05 30.05")>
+    <InlineData("201.50", False, "67.15 67.15 67.20")>
+    <InlineData("201.50", True, "67.20 67.15 67.15")>
+    Public Sub Invoicing_run_books_one_invoice_per_instalment(ByVal total As String, ByVal ungerade As Boolean, ByVal raten As String)
+        TestDb.Scalar("update behandlu set total = " & total & ", ungeraterateamstart = " & ungerade & " where nrbehandlung = 8000")
         Dim m As New frmMain
         m.Show()
         Application.DoEvents()
@@ -64,8 +69,9 @@ Public Class ReportTests
             Dim f = m.MdiChildren.OfType(Of frmFakturierung).Single
             Assert.Equal(2, f.C1Abgeschlossen.RowCount)
             f.ToolStripButton5.PerformClick()
-            Assert.Equal("2:2:0:130.20 3:8000:1:30.05 4:8000:2:30.05 5:8000:3:30.05",
-                         TestDb.Scalar("select string_agg(nrfaktura || ':' || nrbehandlung || ':' || rate || ':' || betrag, ' ' order by nrfaktura) from faktura where nrfaktura > 1"))
+            Assert.Equal("2:2:0 3:8000:1 4:8000:2 5:8000:3",
+                         TestDb.Scalar("select string_agg(nrfaktura || ':' || nrbehandlung || ':' || rate, ' ' order by nrfaktura) from faktura where nrfaktura > 1"))
+            Assert.Equal("130.20 " & raten, TestDb.Scalar("select string_agg(betrag::text, ' ' order by nrfaktura) from faktura where nrfaktura > 1"))
             Assert.Equal("3 3", TestDb.Scalar("select string_agg(status::text, ' ') from behandlu where nrbehandlung in (2, 8000)"))
             Assert.Equal(3L, TestDb.Scalar("select count(*) from faktura where nrdebitor = 2 and status = 0"))
             Assert.Equal(5, TestDb.Scalar("select wert from dbkey where name = 'Faktura'"))

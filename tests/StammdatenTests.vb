@@ -95,6 +95,15 @@ Public Class StammdatenTests
             s.btnSpeichern.Focus()
             s.btnSpeichern.PerformClick()
             Assert.Equal("Barkasse", TestDb.Scalar("select konto from konto where nrkonto = 3"))
+            s.btnNeu.PerformClick()
+            For Each cell In {g.Rows(3).Cells(0), g.Rows(3).Cells(1)}
+                g.CurrentCell = cell
+                g.BeginEdit(True)
+                g.EditingControl.Text = If(cell.ColumnIndex = 0, "4", "Twint")
+            Next
+            s.btnSpeichern.Focus()
+            s.btnSpeichern.PerformClick()
+            Assert.Equal("Twint true", TestDb.Scalar("select konto || ' ' || aktiv from konto where nrkonto = 4"))
         Finally
             f.Close()
         End Try

@@ -18,15 +18,12 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("Archiv")>
-        Public Property DocArchivPath() As String
+        Public ReadOnly Property DocArchivPath() As String
             Get
                 Return CType(Me("DocArchivPath"), String)
             End Get
-            Set(value As String)
-                Me("DocArchivPath") = value
-            End Set
         End Property
     End Class
 End Namespace
