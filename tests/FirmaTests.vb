@@ -16,18 +16,12 @@ Public Class FirmaTests
     ''' <summary>Runs action; when the contact dialog opens, fill fills it and OK is clicked.</summary>
     Private Function WithDialog(ByVal fill As Action(Of frmFirmaAP), ByVal action As Action) As frmFirmaAP
         Dim seen As frmFirmaAP = Nothing
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.OfType(Of frmFirmaAP).FirstOrDefault(Function(x) x.Visible)
-                               If d Is Nothing Then Return
-                               t.Stop()
-                               seen = d
-                               fill(d)
-                               d.btnOK.PerformClick()
-                           End Sub
-        t.Start()
-        action()
-        t.Dispose()
+        TestDb.OnModal(Sub(f)
+                           If seen IsNot Nothing Then Return
+                           seen = f
+                           fill(seen)
+                           seen.btnOK.PerformClick()
+                       End Sub, action)
         Return seen
     End Function
 

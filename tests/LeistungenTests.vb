@@ -221,19 +221,10 @@ Public Class LeistungenTests
     ''' <summary>Runs action while a timer answers the detail dialog with answer.</summary>
     Private Function WithDetail(ByVal answer As Action(Of frmLeistungDetail), ByVal action As Action) As frmLeistungDetail
         Dim seen As frmLeistungDetail = Nothing
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of frmLeistungDetail).ToList
-                                   seen = f
-                                   answer(f)
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-        End Try
+        TestDb.OnModal(Sub(f)
+                           seen = f
+                           answer(seen)
+                       End Sub, action)
         Return seen
     End Function
 

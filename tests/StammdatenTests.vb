@@ -6,23 +6,6 @@ Public Class StammdatenTests
         TestDb.Reset()
     End Sub
 
-    ''' <summary>Runs an action while each modal window it opens is handed to handle.</summary>
-    Private Shared Sub OnModal(ByVal handle As Action(Of Form), ByVal action As Action)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.Modal AndAlso f.Visible Then handle(f)
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
-
     Private Shared Function Titles(ByVal table As String) As Integer
         Return CInt(TestDb.Scalar("select count(*) from spaltendata where tabelle = '" & table & "'"))
     End Function
@@ -37,12 +20,12 @@ Public Class StammdatenTests
         f.Show()
         Application.DoEvents()
         Try
-            OnModal(Sub(d)
-                        Dim s = TryCast(d, frmSysadminTableSelector)
-                        If s Is Nothing Then d.DialogResult = DialogResult.Cancel : Exit Sub
-                        s.cbboxTabelle.SelectedIndex = s.cbboxTabelle.FindStringExact("konto")
-                        s.btnOK.PerformClick()
-                    End Sub, Sub() f.SpaltentitelToolStripMenuItem.PerformClick())
+            TestDb.OnModal(Sub(d)
+                               Dim s = TryCast(d, frmSysadminTableSelector)
+                               If s Is Nothing Then d.DialogResult = DialogResult.Cancel : Exit Sub
+                               s.cbboxTabelle.SelectedIndex = s.cbboxTabelle.FindStringExact("konto")
+                               s.btnOK.PerformClick()
+                           End Sub, Sub() f.SpaltentitelToolStripMenuItem.PerformClick())
             Assert.Equal(Columns("konto"), Titles("konto"))
             Assert.Equal("Konto", TestDb.Scalar("select titel from spaltendata where tabelle = 'konto' and spalte = 'konto'"))
             Assert.Equal("aktiv", TestDb.Scalar("select titel from spaltendata where tabelle = 'konto' and spalte = 'aktiv'"))
@@ -116,15 +99,15 @@ Public Class StammdatenTests
         Application.DoEvents()
         Dim shown As String = Nothing
         Try
-            OnModal(Sub(d)
-                        Dim box = d.Controls.OfType(Of TextBox).FirstOrDefault
-                        If box IsNot Nothing Then
-                            box.Text = "12"
-                        Else
-                            shown = d.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d)
-                        End If
-                        d.DialogResult = DialogResult.OK
-                    End Sub, Sub() f.PruefzifferToolStripMenuItem.PerformClick())
+            TestDb.OnModal(Sub(d)
+                               Dim box = d.Controls.OfType(Of TextBox).FirstOrDefault
+                               If box IsNot Nothing Then
+                                   box.Text = "12"
+                               Else
+                                   shown = d.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d)
+                               End If
+                               d.DialogResult = DialogResult.OK
+                           End Sub, Sub() f.PruefzifferToolStripMenuItem.PerformClick())
             Assert.Equal(" 1", shown)
         Finally
             f.Close()

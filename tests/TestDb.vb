@@ -64,10 +64,15 @@ Public Module TestDb
     ''' Runs an action that opens message boxes and answers each with the given result.
     ''' </summary>
     Public Sub Answering(ByVal answer As DialogResult, ByVal action As Action)
+        OnModal(Sub(f) f.DialogResult = answer, action)
+    End Sub
+
+    ''' <summary>Runs an action while each modal window it opens is handed to handle.</summary>
+    Public Sub OnModal(ByVal handle As Action(Of Form), ByVal action As Action)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.Modal Then f.DialogResult = answer
+                                   If f.Modal AndAlso f.Visible Then handle(f)
                                Next
                            End Sub
         t.Start()
