@@ -64,6 +64,7 @@ Namespace DevComponents.Editors
 
         Public Shadows Property Value As Integer
             Get
+                ValidateEditText()
                 Return CInt(MyBase.Value)
             End Get
             Set(value As Integer)

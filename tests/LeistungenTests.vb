@@ -197,6 +197,26 @@ Public Class LeistungenTests
         End Try
     End Sub
 
+    ''' <summary>Counts typed into the field: 2 and the button, then 1 and the package list's double-click.</summary>
+    <Fact>
+    Public Sub Package_double_click_takes_the_typed_count()
+        Dim p = Open()
+        Try
+            Dim l = p.Behandlung1.Leistungen1
+            l.TabTarife.SelectedTab = l.TabPage2
+            Application.DoEvents()
+            l.lbPakete.SelectedValue = 6000
+            Dim typed = l.intAnzahl.Controls.OfType(Of TextBox).Single
+            typed.Text = "2"
+            l.btnPaketeinfuegen.PerformClick()
+            typed.Text = "1"
+            TestDb.CallPrivate(l, "lbPakete_DoubleClick", l.lbPakete, EventArgs.Empty)
+            Assert.Equal("4010|30.00|1.00|3.10|93.00|false|1 6010|0.00|1.00|25.00|25.00|true|1", Row("nrbehandlung = 1 and nrleistung > 22"))
+        Finally
+            p.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Delete_one_then_several_after_Yes()
         Dim p = Open()
