@@ -354,6 +354,7 @@ Public Class Behandlung
             ' The reload selects the first entry, so the inserted one is reselected afterwards.
             Me.Get_Behandlungen()
             Me.treebehandlungen.SelectedNode = FindNode(Me.treebehandlungen.Nodes, Behandlungsnummer, Behandlungsnummer)
+            nodeselected()
         End If
     End Sub
 
@@ -401,8 +402,9 @@ Public Class Behandlung
         oRow("rabatt") = oPrivat.dsDaten.Tables(0).Rows(0).Item("rabatt")
         oRow("nrestyp") = oPrivat.dsDaten.Tables(0).Rows(0).Item("estyp")
         oRow("behandlungsbeginn") = Now()
-        ' New entries always start as open treatments (status 1) with nrbehandler 1.
-        oRow("status") = 1
+        ' New entries start with nrbehandler 1 as open treatments (status 1), or as open estimates
+        ' (status 4) from the context entry "Neuer Kostenvoranschlag".
+        oRow("status") = If(sender Is NeueBehandlungToolStripMenuItem1 AndAlso NeueBehandlungToolStripMenuItem1.Text = "Neuer Kostenvoranschlag", 4, 1)
         oRow("statusdatum") = Now()
         oRow("erstellt_am") = Now()
         oRow("mutiert_am") = Now()
@@ -424,6 +426,8 @@ Public Class Behandlung
     End Sub
 
     Private Sub tsbtndeletebehandlung_Click(sender As Object, e As EventArgs) Handles tsbtndeletebehandlung.Click
+        ' Only an entry node (Tag > 0) can be deleted.
+        If treebehandlungen.SelectedNode Is Nothing OrElse treebehandlungen.SelectedNode.Tag <= 0 Then Return
         Select Case MsgBox("Datensatz wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Behandlung löschen")
             Case MsgBoxResult.Yes
                 Dim oPatienten As New clsDB
@@ -454,14 +458,17 @@ Public Class Behandlung
     End Sub
 
     Private Sub BehandlungabschliessenToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles BehandlungabschliessenToolStripMenuItem1.Click
-        ' Pending edits in the detail panel are saved before the status change.
+        ' Only an entry node (Tag > 0) can be closed. Pending edits in the detail panel are saved
+        ' before the status change.
+        If treebehandlungen.SelectedNode Is Nothing OrElse treebehandlungen.SelectedNode.Tag <= 0 Then Exit Sub
         Behandungdetail1.Save_Data()
         Dim oPatienten As New clsDB
         ' The number is kept before the reload, because Get_Behandlungen clears the tree and
         ' selects the first entry.
         Dim behandlungsnr As Integer = treebehandlungen.SelectedNode.Tag
         oPatienten.Get_Tabledata("Behandlu", "where nrbehandlung=" & treebehandlungen.SelectedNode.Tag.ToString, "", "", False, Nothing)
-        oPatienten.dsDaten.Tables(0).Rows(0)("Status") = 2
+        ' An open estimate (status 4) becomes a closed estimate (5), a treatment a closed one (2).
+        oPatienten.dsDaten.Tables(0).Rows(0)("Status") = If(oPatienten.dsDaten.Tables(0).Rows(0)("Status") = 4, 5, 2)
         oPatienten.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now()
         oPatienten.dsDaten.Tables(0).Rows(0)("mutierer") = ActUser
         oPatienten.Update_Data()
@@ -482,13 +489,13 @@ Public Class Behandlung
             Dim parentTag As Integer = treebehandlungen.SelectedNode.Parent.Tag
             ctxmenubehandlung.Enabled = True
             Select Case parentTag
-                Case -11
+                Case -11, -22
                     BehandlungZurücksetzenToolStripMenuItem.Enabled = False
                     BehandlungabschliessenToolStripMenuItem1.Enabled = True
                 Case -12
                     BehandlungZurücksetzenToolStripMenuItem.Enabled = True
                     BehandlungabschliessenToolStripMenuItem1.Enabled = False
-                Case -13
+                Case -13, -23
                     BehandlungZurücksetzenToolStripMenuItem.Enabled = True
                     BehandlungabschliessenToolStripMenuItem1.Enabled = False
             End Select

@@ -90,7 +90,7 @@ Public Class Benhandungdetail
         If FormReadonly Then Return True
 
         If HasChanges = True Then
-            Select Case MsgBox("Daten wurden verändert. Wollen Sie die Änderungen speichern", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Select Case MsgBox("Daten wurden verändert. Wollen Sie die Änderungen speichern", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
                 Case MsgBoxResult.Yes
                     Save_Data()
                     Check_Changes = True
@@ -111,6 +111,10 @@ Public Class Benhandungdetail
 
     Private Sub AddChanges(ByVal Container As Control)
 
+        ' The handlers stay attached to the controls, so they are added on the first call only.
+        Static added As Boolean
+        If added Then Exit Sub
+        added = True
         Dim L As New List(Of Control)
         ' With key "*" the suffix to compare is empty, so every named control at any depth
         ' matches.
@@ -924,9 +928,11 @@ Public Class Benhandungdetail
     End Sub
 
     ''' <summary>
-    ''' Same sequence as mtxtTaxpunktwert. It is not guarded by OnGetData, only by the status.
+    ''' Same sequence as mtxtTaxpunktwert. It is skipped during Get_Data and outside the editable
+    ''' statuses.
     ''' </summary>
     Private Sub cbboxNrAnsatz_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbboxNrAnsatz.SelectedIndexChanged
+        If OnGetData Then Exit Sub
         If Behandlungsstatus <> 1 And Behandlungsstatus <> 4 Then Exit Sub
 
         Save_Data()

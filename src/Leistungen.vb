@@ -169,6 +169,7 @@ Public Class Leistungen
                     End Select
 
                 Next
+                Me.lbPakete.DataSource = Nothing
                 Me.lbPakete.Items.Clear()
                 Me.lbPakete.DataSource = IntTables.Inttables.Tables("Tarpaket")
                 Me.lbPakete.DisplayMember = "Paketbezeichnung"
@@ -206,6 +207,7 @@ Public Class Leistungen
                     End If
                 Next
 
+                Me.lbPakete.DataSource = Nothing
                 Me.lbPakete.Items.Clear()
                 Me.lbPakete.DataSource = IntTables.Inttables.Tables("Tarpaket")
                 Me.lbPakete.DisplayMember = "Paketbezeichnung"
@@ -333,7 +335,9 @@ Public Class Leistungen
                         txtfilter.SelectAll()
                     End If
                 Catch ex As Exception
-                    ' The filter text is selected so the next keystroke replaces it.
+                    ' The error is shown and the filter text is selected so the next keystroke
+                    ' replaces it.
+                    MsgBox(ex.Message)
                     txtfilter.SelectAll()
                 End Try
 
@@ -417,8 +421,8 @@ Public Class Leistungen
             Dim strfilter As String = "LeistungnrNeu='" & txtPosition.Text & "'"
             Dim dvdentotar As New DataView(IntTables.Inttables.Tables("Dentotar"), strfilter, strSort, DataViewRowState.CurrentRows)
             Dim DRV As DataRowView
-            ' The position must exist in the Dentotar table. An unknown number throws here, and
-            ' nothing in this method catches it.
+            ' An unknown position leaves the fields as they are.
+            If dvdentotar.Count = 0 Then Exit Sub
             DRV = dvdentotar.Item(0) ' suche über nummer die Leistung
 
             ' Only services billed in TP take points from the tariff type. For any other unit the
@@ -445,8 +449,8 @@ Public Class Leistungen
             Me.txtBezD.Text = DRV("LeistungD")
         Else
 
-            'Taxpunkte suchen
-            Dim dvTarif As New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & Me.txtPosition.Text.ToString, "", DataViewRowState.CurrentRows)
+            'Taxpunkte suchen (an empty or non-numeric position reads as 0, which no tariff has)
+            Dim dvTarif As New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & Val(Me.txtPosition.Text), "", DataViewRowState.CurrentRows)
             Dim DRV As DataRowView
 
             For Each DRV In dvTarif
@@ -529,12 +533,12 @@ Public Class Leistungen
         Dim strfilter As String = "LeistungNrNeu='" & txtPosition.Text.ToString & "'"
         Dim dvdentotar As DataView
 
-        ' An empty SSONummer means manual entry from the form fields. A non-empty SSONummer is
-        ' used as the complete RowFilter expression, not as a number.
+        ' An empty SSONummer means manual entry from the form fields. A non-empty SSONummer, a
+        ' package position, is looked up as LeistungNrNeu.
         If SSONummer = "" Then
             dvdentotar = New DataView(IntTables.Inttables.Tables("Dentotar"), strfilter, strSort, DataViewRowState.CurrentRows)
         Else
-            strfilter = SSONummer
+            strfilter = "LeistungNrNeu='" & SSONummer & "'"
             dvdentotar = New DataView(IntTables.Inttables.Tables("Dentotar"), strfilter, strSort, DataViewRowState.CurrentRows)
         End If
 
@@ -588,7 +592,7 @@ Public Class Leistungen
                     Case Taxpunkttyp.Suva
                         dr("taxpunkte") = DRV("Taxpunkte_UV_MV_IV")
                     Case Taxpunkttyp.Dentotar
-                        Me.DIPunkte.Value = DRV("Taxpunkte_UV_MV_IV")
+                        dr("taxpunkte") = DRV("Taxpunkte_UV_MV_IV")
                 End Select
             End If
         End If
@@ -615,16 +619,18 @@ Public Class Leistungen
                 tot = dr("taxpunkte") * anzahl * 1
                 dr("total") = tot.ToString("N2")
             Else
-                tot = anzahl * 1
+                dr("taxpunkte") = 0
+                dr("frankenprotaxpunkt") = DRV("frankenbetrag")
+                tot = anzahl * dr("frankenprotaxpunkt")
                 dr("total") = tot.ToString("N2")
             End If
 
         End If
 
-        ' The flag comes from the points field's state after the last lookup in the form. This
-        ' applies to package inserts as well. Recalc_Leistungen leaves rows with absolut=1
-        ' unchanged.
-        If DIPunkte.Enabled = False Then
+        ' The flag comes from the points field's state after the last lookup in the form, for a
+        ' package position from its fixed franc amount. Recalc_Leistungen leaves rows with
+        ' absolut=1 unchanged.
+        If (SSONummer = "" And DIPunkte.Enabled = False) Or (SSONummer <> "" And DRV("frankenbetrag") >= 0.1) Then
             dr("absolut") = 1
         Else
             dr("absolut") = 0
@@ -651,7 +657,7 @@ Public Class Leistungen
             Dim dvTarif As DataView
             If ssonummer = "" Then
                 'Taxpunkte suchen
-                dvTarif = New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & Me.txtPosition.Text.ToString, "", DataViewRowState.CurrentRows)
+                dvTarif = New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & Val(Me.txtPosition.Text), "", DataViewRowState.CurrentRows)
 
             Else
                 ' The number is appended unquoted, so it must be numeric or the filter throws.
@@ -796,7 +802,7 @@ Public Class Leistungen
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -893,6 +899,7 @@ Public Class Leistungen
             End If
 
             insLeistung.ShowDialog()
+            insLeistung.Dispose()
             ' The grid is reloaded after every close, whether or not anything changed.
             refresh_leistungen()
         Catch ex As Exception
@@ -912,6 +919,7 @@ Public Class Leistungen
 
 
         insLeistung.ShowDialog()
+        insLeistung.Dispose()
     End Sub
 
     Private Sub GrpTarif_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrpTarif.Enter

@@ -7,14 +7,15 @@ Public Class Patient
             Return m_nrpatient
         End Get
         Set(ByVal value As Integer)
-            ' OnLoad stays True while the number is pushed into the tabs. The history tab is not
-            ' set here; it gets the number when its tab is selected.
+            ' OnLoad stays True while the number is pushed into the tabs. The history tab gets the
+            ' number here only while it is shown, otherwise when its tab is selected.
             Globals.OnLoad = True
             m_nrpatient = value
             PatientDetails1.PatientNr = value
             PatientAbrechnung1.PatientNr = value
             Behandlung1.PatientNr = value
             Finanzen1.Patientnr = value
+            If SuperTabControl1.SelectedTab.Name = "Krankengeschichte" Then Krankengeschichte1.Patientnr = PatientNr
 
             Globals.OnLoad = False
 
@@ -75,6 +76,7 @@ Public Class Patient
 
     Private Sub tstxtsuche_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles tstxtsuche.KeyDown
         If e.KeyCode = Keys.Enter Then
+            If detail_has_changes() = False Then Return
             Dim dbService As New clsDB
             Dim nr As Integer
             nr = dbService.Search("Patient", Me.tstxtsuche.Text)
@@ -153,6 +155,7 @@ Public Class Patient
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs) Handles tsbtnnew.Click
+        If detail_has_changes() = False Then Return
         Dim DBService As New clsDB
         Dim newkey As Integer, Owncol As DataColumn
         Dim NewRow As DataRow
@@ -164,12 +167,12 @@ Public Class Patient
         For Each Owncol In DBService.dsDaten.Tables(0).Columns
             NewRow(Owncol) = DBService.dsDaten.Tables(0).Rows(0).Item(Owncol)
         Next
-        DBService.dsDaten.Tables(0).Rows(0).Item(0) = newkey
-        DBService.dsDaten.Tables(0).Rows(0).Item("Erstellt_am") = Now
-        DBService.dsDaten.Tables(0).Rows(0).Item("mutiert_am") = Now
-        DBService.dsDaten.Tables(0).Rows(0).Item("mutierer") = ActUser
-        DBService.dsDaten.Tables(0).Rows(0).Item("aktiv") = True
-        DBService.dsDaten.Tables(0).Rows(0).Item("Gueltigab") = Now
+        NewRow.Item(0) = newkey
+        NewRow.Item("Erstellt_am") = Now
+        NewRow.Item("mutiert_am") = Now
+        NewRow.Item("mutierer") = ActUser
+        NewRow.Item("aktiv") = True
+        NewRow.Item("Gueltigab") = Now
         DBService.dsDaten.Tables(0).Rows.Add(NewRow)
         DBService.Update_Data()
         PatientNr = newkey

@@ -24,9 +24,8 @@ Public Class PatientDetails
                 log.Writelog("Partnerdetails: Get_Data Start", clsLog.Logtype.Information)
                 Get_Data()
                 log.Writelog("Partnerdetails: Get_Data Ende", clsLog.Logtype.Information)
-                ' Loading the controls in Get_Data fires the change handlers attached by earlier
-                ' calls, so HasChanges must be reset after both Get_Data and AddChanges. Each set
-                ' attaches one more handler per control.
+                ' Loading the controls in Get_Data fires the change handlers attached by an earlier
+                ' call, so HasChanges must be reset after both Get_Data and AddChanges.
                 AddChanges(Me)
                 HasChanges = False
                 Globals.EVH.Fire_PatName_Changed(Patientname, PatientNr)
@@ -77,7 +76,7 @@ Public Class PatientDetails
             Return True
         End If
         If HasChanges Then
-            Select Case MsgBox("Daten wurden verändert. Wollen Sie die Änderungen speichern", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Select Case MsgBox("Daten wurden verändert. Wollen Sie die Änderungen speichern", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
                 Case MsgBoxResult.Yes  'DO IT
                     Save_Data()
                     Return True
@@ -93,6 +92,10 @@ Public Class PatientDetails
     End Function
 
     Private Sub AddChanges(ByVal Container As Control)
+        ' The handlers stay attached to the controls, so they are added on the first call only.
+        Static added As Boolean
+        If added Then Exit Sub
+        added = True
         Dim controllist As New List(Of Control)
         GetControl(Me, "*", controllist, False)
         Dim eh As New EventHandler(AddressOf ChangesMade)
@@ -273,11 +276,13 @@ Public Class PatientDetails
                         log.Writelog("--Partnerdtails: Get_Data: " & ctrl.Name & " " & cl.ColumnName, clsLog.Logtype.Information)
                         dt = ctrl
                         Try
-                            ' A value that cannot be converted, such as DBNull, is skipped. The
-                            ' picker keeps its previous value, and Save_Data writes that value
-                            ' back.
+                            ' A value that cannot be converted, such as DBNull, blanks the picker
+                            ' with a CustomFormat of one space, which Save_Data stores as null.
                             dt.Value = dr(cl.ColumnName)
+                            dt.Format = DateTimePickerFormat.Short
                         Catch
+                            dt.CustomFormat = " "
+                            dt.Format = DateTimePickerFormat.Custom
                         End Try
                         Exit For
                     End If
@@ -316,7 +321,9 @@ Public Class PatientDetails
                 End Select
             Next
         Catch ex As Exception
+            ' Logged and passed on, so the PatientNr setter neither clears the flag nor renames.
             log.Writelog("Privatdetails: Get_Data: " & ctrlname & " / " & col & " " & ex.Message, clsLog.Logtype.ApplError)
+            Throw
         End Try
     End Sub
 
@@ -371,7 +378,7 @@ Public Class PatientDetails
                     Exit For
                 ElseIf UCase(ctrl.Name) = ("DT" & UCase(cl.ColumnName)) Then
                     dt = ctrl
-                    dr(cl.ColumnName) = dt.Value
+                    dr(cl.ColumnName) = If(dt.Format = DateTimePickerFormat.Custom, DBNull.Value, CObj(dt.Value))
                     Exit For
                 End If
             Next
@@ -453,6 +460,11 @@ Public Class PatientDetails
             txtBriefanrede.Text = neu
         End If
 
+    End Sub
+
+    Private Sub dtgebdat_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtgebdat.ValueChanged, dtGueltigab.ValueChanged, dtgueltigbis.ValueChanged
+        ' Picking a date makes a blanked picker show it again.
+        sender.Format = DateTimePickerFormat.Short
     End Sub
 
     Private Sub txtPLZ_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPLZ.Leave

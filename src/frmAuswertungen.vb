@@ -37,7 +37,8 @@ Public Class frmAuswertungen
                 frm.Print_Rechnung(False, True, 0)
                 frm.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

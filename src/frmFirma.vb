@@ -42,7 +42,7 @@ Public Class frmFirma
             ' Yes saves before moving on and No discards the edits by clearing the flag. A False
             ' return stops the caller's navigation.
             Select Case MsgBox("Daten wurden verändert. Wollen Sie die Änderungen speichern", _
-                               MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+                               MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
                 Case MsgBoxResult.Yes
                     Call Save_Data()
                     Return True
@@ -57,6 +57,10 @@ Public Class frmFirma
         End If
     End Function
     Private Sub AddChanges(ByVal Container As Control)
+        ' The handlers stay attached to the controls, so they are added on the first call only.
+        Static added As Boolean
+        If added Then Exit Sub
+        added = True
         Dim L As New List(Of Control)
         ' With key "*", Substring(1) is "" and is compared with a suffix of length 0, so every
         ' control on the form, nested ones included, is collected.

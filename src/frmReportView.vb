@@ -62,7 +62,9 @@ Public Class frmReportView
             freport.Load(s)
 
         Catch ex As Exception
+            ' Nothing is printed, exported or booked with a report that did not load.
             MsgBox(ex.Message)
+            Throw
         End Try
 
         daten.Tables.Add(db.dsDaten.Tables.Item(0).Copy)
@@ -190,7 +192,7 @@ Public Class frmReportView
             ref1 = db.dsDaten.Tables.Item(0).Rows(0).Item("Nur_Franken").ToString
             zs = db.dsDaten.Tables.Item(0).Rows(0).Item("Nur_Rappen").ToString
             Do While Microsoft.VisualBasic.Len(zs) < 2
-                zs = zs & "0"
+                zs = "0" & zs
             Loop
             ref1 = ref1 & zs
             ' The amount is padded to 10 digits. For example, Franken 123 and Rappen 45 give
@@ -204,7 +206,7 @@ Public Class frmReportView
             ref1 = db.dsDaten.Tables.Item(0).Rows(0).Item("vs_besrid").ToString & db.dsDaten.Tables.Item(0).Rows(0).Item("fakturanr").ToString & "0000"
 
             zs = Year(Now).ToString
-            zs = zs.Substring(0, 2)
+            zs = zs.Substring(2, 2)
             ref1 = ref1 & zs
             zs = Month(Now).ToString
             Do While Microsoft.VisualBasic.Len(zs) < 2
@@ -215,6 +217,7 @@ Public Class frmReportView
             Do While Microsoft.VisualBasic.Len(zs) < 2
                 zs = "0" & zs
             Loop
+            ref1 = ref1 & zs
             ref1 = ref1 & Trim(Pruefziffer(ref1))
 
             ref2 = ref2 & "+" & ref1

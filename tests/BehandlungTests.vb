@@ -108,25 +108,60 @@ Public Class BehandlungTests
     <Theory>
     <InlineData(1, True, "Behandlung abschliessen", True)>
     <InlineData(2, False, "Behandlung abschliessen", True)>
+    <InlineData(4, True, "Kostenvoranschlag abschliessen", False)>
     <InlineData(5, False, "Kostenvoranschlag abschliessen", False)>
     Public Sub Context_menu_follows_the_group(ByVal nr As Integer, ByVal canClose As Boolean, ByVal text As String, ByVal resetShown As Boolean)
         Open(1)
         RightClick(nr)
         Assert.Equal(nr, CInt(b.treebehandlungen.SelectedNode.Tag))
         TestDb.CallPrivate(b, "ctxmenubehandlung_Opening", b.ctxmenubehandlung, New ComponentModel.CancelEventArgs)
-        If nr <> 5 Then Assert.Equal(canClose, b.BehandlungabschliessenToolStripMenuItem1.Enabled)
+        Assert.Equal(canClose, b.BehandlungabschliessenToolStripMenuItem1.Enabled)
         Assert.Equal(text, b.BehandlungabschliessenToolStripMenuItem1.Text)
         Assert.Equal(resetShown, b.BehandlungZurücksetzenToolStripMenuItem.Available)
     End Sub
 
-    <Fact>
-    Public Sub Close_saves_the_details_and_moves_the_node_to_Abgeschlossen()
+    <Theory>
+    <InlineData(1, 2, -12)>
+    <InlineData(4, 5, -23)>
+    Public Sub Close_saves_the_details_and_moves_the_node_to_Abgeschlossen(ByVal nr As Integer, ByVal status As Integer, ByVal group As Integer)
         Open(1)
+        Click(nr)
         d.txtFallnummer.Text = "F-17"
         b.BehandlungabschliessenToolStripMenuItem1.PerformClick()
-        Assert.Equal("2 F-17", Db("select status || ' ' || fallnummer from behandlu where nrbehandlung=1"))
-        Assert.Equal(-12, CInt(b.treebehandlungen.SelectedNode.Parent.Tag))
-        Assert.Equal(1, CInt(b.treebehandlungen.SelectedNode.Tag))
+        Assert.Equal(status & " F-17", Db("select status || ' ' || fallnummer from behandlu where nrbehandlung=" & nr))
+        Assert.Equal(group, CInt(b.treebehandlungen.SelectedNode.Parent.Tag))
+        Assert.Equal(nr, CInt(b.treebehandlungen.SelectedNode.Tag))
+    End Sub
+
+    <Fact>
+    Public Sub Close_and_delete_on_a_group_change_nothing()
+        Open(1)
+        Click(-11)
+        TestDb.Answering(DialogResult.Yes, Sub() b.BehandlungLöschenToolStripMenuItem1.PerformClick())
+        b.BehandlungabschliessenToolStripMenuItem1.PerformClick()
+        Assert.Equal("1 true", Db("select status || ' ' || aktiv from behandlu where nrbehandlung=1"))
+    End Sub
+
+    <Fact>
+    Public Sub New_estimate_from_the_context_menu_is_an_open_estimate()
+        Open(1)
+        RightClick(4)
+        TestDb.CallPrivate(b, "ctxmenubehandlung_Opening", b.ctxmenubehandlung, New ComponentModel.CancelEventArgs)
+        b.NeueBehandlungToolStripMenuItem1.PerformClick()
+        Assert.Equal("4", Db("select status from behandlu where nrbehandlung=(select max(nrbehandlung) from behandlu)"))
+        Assert.Equal(-22, CInt(b.treebehandlungen.SelectedNode.Parent.Tag))
+    End Sub
+
+    ''' <summary>A service total edited by hand stays when another patient's treatment and then this one are shown.</summary>
+    <Fact>
+    Public Sub Loading_a_treatment_leaves_its_services_alone()
+        Open(1)
+        TestDb.Scalar("update leistung set total = 35.00 where nrleistung = 1")
+        p.PatientNr = 2
+        Assert.Equal(6, d.Behandlungsnr)
+        p.PatientNr = 1
+        Assert.Equal(1, d.Behandlungsnr)
+        Assert.Equal("35.00", Db("select total from leistung where nrleistung=1"))
     End Sub
 
     ''' <summary>Invoice type, its billing type, rate, tax point and point value; services repriced.</summary>

@@ -197,6 +197,49 @@ Public Class LeistungenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With a Dentotar chapter selected, the package's positions are inserted from the Dentotar rows
+    ''' of the same numbers; the last pick was a point position.
+    ''' </summary>
+    <Fact>
+    Public Sub Package_in_a_Dentotar_chapter_inserts_its_Dentotar_rows()
+        Dim p = Open()
+        Try
+            Dim l = p.Behandlung1.Leistungen1
+            l.TaxPunkte = Leistungen.Taxpunkttyp.Dentotar
+            l.Dentotar = True
+            l.TreeTarifGruppen.SelectedNode = l.TreeTarifGruppen.Nodes.Item(1).Nodes.Item(0)
+            Pick(l, "01010")
+            l.TabTarife.SelectedTab = l.TabPage2
+            Application.DoEvents()
+            l.lbPakete.SelectedValue = 6000
+            l.intAnzahl.Value = 2
+            l.btnPaketeinfuegen.PerformClick()
+            Assert.Equal("4010|30.00|2.00|3.10|60.00|false|1 6010|0.00|2.00|25.00|50.00|true|1", Row("nrbehandlung = 1 and nrleistung > 20"))
+        Finally
+            p.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Leaving the position field empty or unknown changes no field.</summary>
+    <Theory>
+    <InlineData(False, "")>
+    <InlineData(True, "99999")>
+    Public Sub Leaving_an_unusable_position_keeps_the_fields(ByVal dentotar As Boolean, ByVal position As String)
+        Dim p = Open()
+        Try
+            Dim l = p.Behandlung1.Leistungen1
+            l.Dentotar = dentotar
+            l.TreeTarifGruppen.SelectedNode = l.TreeTarifGruppen.Nodes.Item(1).Nodes.Item(0)
+            Pick(l, "4010")
+            Dim picked = l.txtBezD.Text
+            Pick(l, position)
+            Assert.Equal(picked, l.txtBezD.Text)
+        Finally
+            p.Close()
+        End Try
+    End Sub
+
     ''' <summary>Counts typed into the field: 2 and the button, then 1 and the package list's double-click.</summary>
     <Fact>
     Public Sub Package_double_click_takes_the_typed_count()

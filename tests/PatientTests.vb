@@ -57,6 +57,24 @@ Public Class PatientTests
         End Try
     End Sub
 
+    ''' <summary>New patient and search ask like the navigation buttons; Yes saves the edit first.</summary>
+    <Theory>
+    <InlineData("new")>
+    <InlineData("search")>
+    Public Sub New_patient_and_search_ask_to_save_changes_first(ByVal action As String)
+        Dim p = Open()
+        Try
+            p.PatientDetails1.txtName.Text = "Neu"
+            p.tstxtsuche.Text = "Meier"
+            TestDb.Answering(DialogResult.Yes, Sub()
+                                                   If action = "new" Then p.tsbtnnew.PerformClick() Else TestDb.CallPrivate(p, "tstxtsuche_KeyDown", p.tstxtsuche, New KeyEventArgs(Keys.Enter))
+                                               End Sub)
+            Assert.Equal("Neu", Db("select name from privat where nrprivat=1"))
+        Finally
+            Discard(p)
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("Meier", 2)>
     <InlineData("Keller Peter", 3)>
@@ -182,10 +200,36 @@ Public Class PatientTests
             p.tsbtnSave.PerformClick()
             Assert.False(d.HasChanges)
             Assert.Equal("Müller 2 true true", Db("select name || ' ' || nranrede || ' ' || garant || ' ' || patient from privat where nrprivat=1"))
+            Assert.Equal("1960-05-04 2020-01-01 ", Db("select concat_ws(' ', gebdat, gueltigab::date, coalesce(gueltigbis::text, '')) from privat where nrprivat=1"))
             Assert.Equal(Date.Today.ToString("yyyy-MM-dd"), Db("select to_char(mutiert_am, 'YYYY-MM-DD') from privat where nrprivat=1"))
             Assert.StartsWith("1 Müller Hans", p.Text)
         Finally
             p.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub History_tab_follows_the_patient_while_shown()
+        Dim p = Open()
+        Try
+            p.SuperTabControl1.SelectedTab = p.Krankengeschichte
+            Assert.Equal(2, CType(p.Krankengeschichte1.C1KG.DataSource, DataTable).Rows.Count)
+            p.tsbtnnext.PerformClick()
+            Assert.Equal("Kontrolle, kein Befund.", CType(p.Krankengeschichte1.C1KG.DataSource, DataTable).Rows(0)("eintrag"))
+        Finally
+            p.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Loading_a_missing_patient_keeps_the_edits_flag()
+        Dim p = Open()
+        Try
+            p.PatientDetails1.txtName.Text = "Neu"
+            p.PatientNr = 9999
+            Assert.True(p.PatientDetails1.HasChanges)
+        Finally
+            Discard(p)
         End Try
     End Sub
 

@@ -96,7 +96,7 @@ Public Class ReportTests
             Assert.Contains("8000" & vbTab & "2" & vbTab, Listing(v))
             Dim es = lines(Array.IndexOf(lines, "ESDaten") + 2).Split(vbTab)
             Assert.Equal({"2", "30", "05", "01", "123456", "01000162"}, es.Take(6).ToArray)
-            Dim ref1 As String = "12345620000" & Now.ToString("yyyy").Substring(0, 2) & Now.ToString("MM")
+            Dim ref1 As String = "12345620000" & Now.ToString("yyMMdd")
             Assert.Equal(ref1 & Trim(v.Pruefziffer(ref1)) & " ", es(6))
             Assert.Equal("0100000030055>+" & es(6) & "010001628>", es(7))
         Finally
