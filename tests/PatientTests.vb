@@ -192,6 +192,8 @@ Public Class PatientTests
     Public Sub Save_writes_a_field_a_combo_value_and_an_address_type()
         Dim p = Open()
         Try
+            p.tsbtnlast.PerformClick()
+            p.tsbtnfirst.PerformClick()
             Dim d = p.PatientDetails1
             d.txtName.Text = "Müller"
             d.cbboxNrAnrede.SelectedValue = 2
