@@ -245,7 +245,7 @@ Public Class PatientDetails
         Dim ctrlname As String = Nothing
         Try
             ' A row for PatientNr must exist. Rows(0) throws on an empty result, and Get_Data logs
-            ' that error.
+            ' that error and passes it on.
             DB.Get_Tabledata("privat", " where nrprivat=" & PatientNr.ToString, "", "", False, Nothing)
             dr = DB.dsDaten.Tables(0).Rows(0)
             For Each cl In DB.dsDaten.Tables(0).Columns
