@@ -1,4 +1,4 @@
--- Issue 5 (treatments): patient 5000 with its own billing defaults, the worked example of
+-- Treatments: patient 5000 with its own billing defaults, the worked example of
 -- Recalc_Totale as treatment 5000 (services 1000, of which 400 SSO 4000-4999; prepayment 200;
 -- one instalment with surcharge 20; discount still 0) and an inactive treatment 5001.
 insert into estyp values (5000, 'ESR rot', '01', '654321', '010005000');

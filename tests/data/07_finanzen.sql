@@ -1,4 +1,4 @@
--- Issue 7 (history and finances tabs): patient 2's history entry and prepayment, which patient 1's
+-- History and finances tabs: patient 2's history entry and prepayment, which patient 1's
 -- tabs must not list; titles of the open-invoices grid, which Finanzen captions as Offene_Rechnungen.
 insert into kg values (7000, 2, '2024-05-01', 'Kontrolle, kein Befund.');
 insert into zahlung (nrzahlung, nrdebitor, nrfaktura, nrbehandlung, betrag, nrkonto, valuta, vorauszahlung,
