@@ -613,10 +613,10 @@ Public Class Benhandungdetail
         ' decimals.
         total = total + CDbl(txtcBehandlungstotal.Text)
 
-        txtcRatenzuschlat.Text = Round5(Ratenzuschlag.ToString).ToString
+        txtcRatenzuschlat.Text = Round5(Ratenzuschlag.ToString)
 
         total = total - v
-        txtcVorauszahlungen.Text = Round5(v.ToString).ToString
+        txtcVorauszahlungen.Text = Round5(v.ToString)
         Dim Rabatt As Double
         Try
             Rabatt = total
@@ -634,7 +634,7 @@ Public Class Benhandungdetail
 
 
         total += Ratenzuschlag
-        txtcTotal.Text = Round5(total.ToString).ToString
+        txtcTotal.Text = Round5(total.ToString)
         ' evh_Totale_Berechnet in this control handles Totale_Berechnet. When this raises it with
         ' the same number, that handler saves the row, so each recalculation can write to the
         ' database.

@@ -234,7 +234,6 @@ Public Class Leistungen
         ' here must be made in all of them.
         If Dentotar And Len(TreeTarifGruppen.SelectedNode.DataKeyString) < 3 Then 'Dentotar? -> Leistungen laden
             Try
-                Dim dvdentotar As New DataView(IntTables.Inttables.Tables("Dentotar"))
                 Dim strSort As String = "leistungnrneu, leistungd"
                 ' A prefix match on the chapter number selects every level 3 service row of the
                 ' chosen chapter.
@@ -350,10 +349,6 @@ Public Class Leistungen
         Dim dvtarif As DataView
         If Dentotar And Len(TreeTarifGruppen.SelectedNode.DataKeyString) < 3 Then 'Dentotar? -> Leistungen laden
 
-            Dim strSort As String = ""
-            Dim strfilter As String = "Leistungnrneu='" & Me.lbtarif1.SelectedValue.ToString & "'"
-            Dim dvdentotar As New DataView(IntTables.Inttables.Tables("Dentotar"), strfilter, strSort, DataViewRowState.CurrentRows)
-            'Leistungsliste laden
             Me.txtPosition.Text = Me.lbtarif1.SelectedValue.ToString
             txtPosition_TextChanged(sender, e)
 
@@ -480,8 +475,7 @@ Public Class Leistungen
                     Me.DIPunkte.Value = 0
                     DIPunkte.Enabled = False
                     Me.DIMenge.Value = 1
-                    Dim x As Double = DRV("Frankenbetrag")
-                    Me.diwert.Value = x
+                    Me.diwert.Value = DRV("Frankenbetrag")
                     Me.txtBezD.Text = DRV("BezD")
                 End If
                 ' Only the first matching tariff row is used.
@@ -530,7 +524,7 @@ Public Class Leistungen
 
     Sub Leistung_Einfuegen_Dentotar(ByVal SSONummer As String, ByVal anzahl As Integer)
         Dim strSort As String = ""
-        Dim strfilter As String = "LeistungNrNeu='" & txtPosition.Text.ToString & "'"
+        Dim strfilter As String = "LeistungNrNeu='" & txtPosition.Text & "'"
         Dim dvdentotar As DataView
 
         ' An empty SSONummer means manual entry from the form fields. A non-empty SSONummer, a
@@ -661,7 +655,7 @@ Public Class Leistungen
 
             Else
                 ' The number is appended unquoted, so it must be numeric or the filter throws.
-                dvTarif = New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & ssonummer.ToString, "", DataViewRowState.CurrentRows)
+                dvTarif = New DataView(IntTables.Inttables.Tables("Tarif"), "sso_nummer=" & ssonummer, "", DataViewRowState.CurrentRows)
             End If
 
             Dim DRV As DataRowView

@@ -26,7 +26,6 @@ Public Class frmAuswertungen
         Try
             '-- Fakturierung
             If C1Auswertungen.Columns("Design_Funktion").Value = "Fakturierung" Then
-                Dim strDesign_Funktion As String = C1Auswertungen.Columns("Design_Funktion").Value
                 Dim strSQL As String = C1Auswertungen.Columns("SQL").Value
                 ' The highest treatment number goes to the report with the row's stored query.
                 Dim strMaxNummer As String = db.Get_Datavalue("Select top 1 nrbehandlung from behandlu order by nrbehandlung desc", "")
