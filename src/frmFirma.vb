@@ -329,12 +329,12 @@ Public Class frmFirma
                     ' clears it. A null column arrives as an empty string, cannot be compared with
                     ' False, and ends unticked in the Catch.
                     If value <> False Then
-                        chklbAdresstyp.SetItemCheckState(i, 1)
+                        chklbAdresstyp.SetItemCheckState(i, CheckState.Checked)
                     Else
-                        chklbAdresstyp.SetItemCheckState(i, 0)
+                        chklbAdresstyp.SetItemCheckState(i, CheckState.Unchecked)
                     End If
                 Catch ex As Exception
-                    chklbAdresstyp.SetItemCheckState(i, 0)
+                    chklbAdresstyp.SetItemCheckState(i, CheckState.Unchecked)
                 End Try
             End If
         Next
