@@ -220,19 +220,19 @@ Public Class Behandlung
         oNodeKostenvoranschlag.Nodes.Add(oNodeKostenAbgeschlossen)
 
         Dim firstBehandlungsnr As Integer = 0
-        For Each oNode As DataRow In DB.dsDaten.Tables(0).Rows
+        For Each oRow As DataRow In DB.dsDaten.Tables(0).Rows
             ' Stays 0 when the patient has no active rows, in which case no entry is selected and
             ' the tabs stay hidden.
-            If firstBehandlungsnr = 0 Then firstBehandlungsnr = oNode.Item("nrbehandlung")
+            If firstBehandlungsnr = 0 Then firstBehandlungsnr = oRow.Item("nrbehandlung")
             Dim oChildNode As New DevComponents.AdvTree.Node
-            oChildNode.Tag = oNode.Item("nrbehandlung")
-            Dim dblAmount As Double = oNode.Item("Total")
+            oChildNode.Tag = oRow.Item("nrbehandlung")
+            Dim dblAmount As Double = oRow.Item("Total")
             ' Shows the start value, then the total with two decimals in the current culture, e.g.
             ' a Total of 1234.5 shows as "1,234.50" under an English culture.
-            oChildNode.Text = oNode.Item("behandlungsbeginn") + " / " + dblAmount.ToString("N2")
+            oChildNode.Text = oRow.Item("behandlungsbeginn") + " / " + dblAmount.ToString("N2")
             ' Statuses 1 to 3 go under Behandlungen and 4 to 5 under Kostenvoranschlag. A row with
             ' any other status is loaded but gets no node.
-            Select Case oNode.Item("status")
+            Select Case oRow.Item("status")
                 Case 1
                     oChildNode.ImageIndex = 2
                     oNodeBehandlungOffen.Nodes.Add(oChildNode)
@@ -430,15 +430,15 @@ Public Class Behandlung
         If treebehandlungen.SelectedNode Is Nothing OrElse treebehandlungen.SelectedNode.Tag <= 0 Then Return
         Select Case MsgBox("Datensatz wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Behandlung löschen")
             Case MsgBoxResult.Yes
-                Dim oPatienten As New clsDB
+                Dim oBehandlung As New clsDB
                 ' The selected node's Tag is taken as nrbehandlung.
-                oPatienten.Get_Tabledata("Behandlu", "where nrbehandlung=" & treebehandlungen.SelectedNode.Tag.ToString, "", "", False, Nothing)
+                oBehandlung.Get_Tabledata("Behandlu", "where nrbehandlung=" & treebehandlungen.SelectedNode.Tag.ToString, "", "", False, Nothing)
                 ' The row is only flagged inactive, not removed. The reload then hides it.
-                oPatienten.dsDaten.Tables(0).Rows(0)("aktiv") = 0
-                oPatienten.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now()
-                oPatienten.dsDaten.Tables(0).Rows(0)("mutierer") = ActUser
-                oPatienten.Update_Data()
-                oPatienten.Dispose()
+                oBehandlung.dsDaten.Tables(0).Rows(0)("aktiv") = 0
+                oBehandlung.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now()
+                oBehandlung.dsDaten.Tables(0).Rows(0)("mutierer") = ActUser
+                oBehandlung.Update_Data()
+                oBehandlung.Dispose()
                 get_Behandlungen()
             Case Else
                 Return
@@ -462,17 +462,17 @@ Public Class Behandlung
         ' before the status change.
         If treebehandlungen.SelectedNode Is Nothing OrElse treebehandlungen.SelectedNode.Tag <= 0 Then Exit Sub
         Behandungdetail1.Save_Data()
-        Dim oPatienten As New clsDB
+        Dim oBehandlung As New clsDB
         ' The number is kept before the reload, because Get_Behandlungen clears the tree and
         ' selects the first entry.
         Dim behandlungsnr As Integer = treebehandlungen.SelectedNode.Tag
-        oPatienten.Get_Tabledata("Behandlu", "where nrbehandlung=" & treebehandlungen.SelectedNode.Tag.ToString, "", "", False, Nothing)
+        oBehandlung.Get_Tabledata("Behandlu", "where nrbehandlung=" & treebehandlungen.SelectedNode.Tag.ToString, "", "", False, Nothing)
         ' An open estimate (status 4) becomes a closed estimate (5), a treatment a closed one (2).
-        oPatienten.dsDaten.Tables(0).Rows(0)("Status") = If(oPatienten.dsDaten.Tables(0).Rows(0)("Status") = 4, 5, 2)
-        oPatienten.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now()
-        oPatienten.dsDaten.Tables(0).Rows(0)("mutierer") = ActUser
-        oPatienten.Update_Data()
-        oPatienten.Dispose()
+        oBehandlung.dsDaten.Tables(0).Rows(0)("Status") = If(oBehandlung.dsDaten.Tables(0).Rows(0)("Status") = 4, 5, 2)
+        oBehandlung.dsDaten.Tables(0).Rows(0)("mutiert_am") = Now()
+        oBehandlung.dsDaten.Tables(0).Rows(0)("mutierer") = ActUser
+        oBehandlung.Update_Data()
+        oBehandlung.Dispose()
         get_Behandlungen()
 
         treebehandlungen.SelectedNode = FindNode(Me.treebehandlungen.Nodes, behandlungsnr, behandlungsnr)

@@ -36,24 +36,24 @@ Public Class MyCombobox
       ' Empties the loader's dataset so that Tables(0) below is the table just loaded.
       db.dsDaten.Tables.Clear()
       Try
-        Dim intineas As Boolean = False
+        Dim inInttables As Boolean = False
         ' The cache key is TableAlias when set, otherwise the table name, so one table can be
         ' cached several times under different aliases.
         For Each gm_intdt As DataTable In IntTables.Inttables.Tables 'ich hole mir die Tabelle wenn sie nicht in den Inttables ist.
           If TableAlias <> "" Then
             If gm_intdt.TableName = TableAlias Then
-              intineas = True
+              inInttables = True
             End If
           Else
 
             If gm_intdt.TableName = value Then
-              intineas = True
+              inInttables = True
             End If
           End If
 
         Next
 
-        If intineas = False Then
+        If inInttables = False Then
           If Dataselection <> "" Then
             ' A given Dataselection replaces the default filter on active rows.
             db.Get_Tabledata(value, " ", Dataselection, "", False, Nothing)
